@@ -126,4 +126,14 @@ Module Define
 
     Public ContorlType As UShort
     Public ActionType() As String
+    Public Enum info_Text
+        读取配置数据错误
+    End Enum
+    ''' <summary>
+    ''' The message in the current language: the member's own text, or English where InitValue(1) is 1.
+    ''' </summary>
+    Public Function Info(ByVal text As info_Text) As String
+        If InitValue(1) = 1 Then Return "Read config data error"
+        Return text.ToString()
+    End Function
 End Module
