@@ -6,7 +6,7 @@ Public Class Frm_Bat
     ''' <summary>
     ''' ReadWriteFlag 1 reloads, 2 saves; it is then cleared so later enable changes do nothing.
     ''' </summary>
-    Private Sub Frm_Volt_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Bat_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If ReadWriteFlag = 1 Then
             ReadValue()
         ElseIf ReadWriteFlag = 2 Then
@@ -15,11 +15,11 @@ Public Class Frm_Bat
         ReadWriteFlag = 0
     End Sub
 
-    Private Sub Frm_Volt_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Bat_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         WriteValue()
     End Sub
 
-    Private Sub Frm_Volt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Bat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Language_Translate()
         ReadValue()
     End Sub
