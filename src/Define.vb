@@ -38,7 +38,7 @@ Module Define
     Public CRCL, CRCH As Byte
     Public InData As UShort()
     Public ModAddr As Byte
-    Public RemoteContorlFlag As Byte = &H1
+    Public RemoteControlFlag As Byte = &H1
     Public CancelFlag As Byte = &H1
     Public SpeedFlag As Boolean = True
 
@@ -53,7 +53,7 @@ Module Define
     Public WriteZiKuFlag As Boolean = True
     Public ZK_Num_HZ, ZK_Num_OHZ, ZK_Num_OASC, ZK_Num_Label As Integer
     Public Display_Str As Boolean = False
-    Public Display_Output_Costom As Boolean = False
+    Public Display_Output_Custom As Boolean = False
     Public EventLog(,) As String
     Public GetName(), GetActionName(), GetValue(), CloseForm As String
     Public ComCmd As Cmd
@@ -64,7 +64,7 @@ Module Define
     Public WriteChinese, WriteOther As Boolean
     Public USB_Com As Boolean                                             'USB转串口标志
 
-    Public Output_Frm_Num, Input_Frm_Num, Realay_define_Num, Sensor_Frm_Num, Bat_Frm_Num As Byte
+    Public Output_Frm_Num, Input_Frm_Num, Relay_define_Num, Sensor_Frm_Num, Bat_Frm_Num As Byte
     Public Sensor_Addr, Sensor_Addr1 As UInt32
     Public WStrWordUcodeFlag As Boolean = False
     ''' <summary>
@@ -124,7 +124,7 @@ Module Define
     Public InputIndex As Byte
     Public SensorIndex As Byte
 
-    Public ContorlType As UShort
+    Public ControlType As UShort
     Public ActionType() As String
     Public Enum info_Text
         读取配置数据错误
