@@ -11,14 +11,7 @@ Module Define
     Public ModConfig As UShort()
     Public RealTimeData As UShort()
     Public BitData As UShort()
-    ''' <summary>
-    ''' Bound 87 gives 88 bytes, index 0 to 87.
-    ''' </summary>
     Public LCD_Buffer(87) As Byte
-    ''' <summary>
-    ''' Upper bounds are inclusive: Hzk holds 1024 rows of 24 bytes, Ezk 246 rows of 12, Tzk 512
-    ''' rows of 24 and Qzk 512 rows of 12.
-    ''' </summary>
     Public Hzk(1023, 23) As Byte
     Public Ezk(245, 11) As Byte
     Public Tzk(511, 23) As Byte
@@ -30,9 +23,6 @@ Module Define
     ''' Seven slots, one per InitStr entry by index; keep both lengths equal.
     ''' </summary>
     Public InitValue(6) As String
-    ''' <summary>
-    ''' Two by two, index 0 and 1 in each dimension.
-    ''' </summary>
     Public OperatePW(1, 1) As String
     Public Const Mode_Version As UShort = 10
     Public CRCL, CRCH As Byte
@@ -83,9 +73,6 @@ Module Define
         Public ReadJZData As Boolean
         Public WriteJZData As UInteger
     End Structure
-    ''' <summary>
-    ''' 总数 equals the count of the members above it, which is 3.
-    ''' </summary>
     Public Enum Action As Byte
         报警停机 = 0
         警告 = 1
@@ -104,9 +91,6 @@ Module Define
     Public Const HMC6000_PY5 As Integer = 261
     Public Const HMC6000_PY6 As Integer = 269
     Public Const HMC6000_PY7 As Integer = 365
-    ''' <summary>
-    ''' Derived from HMC6000_PY7: 365 + 96 = 461, so changing PY7 also moves this start.
-    ''' </summary>
     Public Const HMC6000_PYStrStart As Integer = HMC6000_PY7 + 96
     Public Const HMC6000_PYMAX As Integer = 591
 
